@@ -176,12 +176,6 @@ Salir_ConectaUSB:
 
     End Function
 
-    Private Enum Apareo
-        BT = 1
-        Radio = 2
-        Movil = 3
-    End Enum
-
     Private Sub LeerApareo(ByVal Valor As Int16, ByVal Quien As Apareo)
         panelAparear.Enabled = True
 
