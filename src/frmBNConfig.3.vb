@@ -183,9 +183,9 @@ Partial Public Class frmBNConfig
         ' just read as unchanged.
         LblWarning.Visible = False
 
-        ' Only type 0 is handled as pilot/copilot. Every other type, including 2, takes the radio
-        ' branch.
-        If tipo_dispositivo = 0 Then
+        ' Types 0 and 1 (pilot and copilot) are compared with the PC presets; only type 2 takes the
+        ' radio branch.
+        If tipo_dispositivo <> 2 Then
             getDFUversion("CVC_piloto")
             compararPresetPC()
         Else
