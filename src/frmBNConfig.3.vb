@@ -503,17 +503,17 @@ Partial Public Class frmBNConfig
         txtNap_P.Text = "1D27"
 
     End Sub
-    Private Sub txtUAP_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtNAP.Validating
+    Private Sub txtUAP_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtUAP.Validating
         txtUAP.Text = "00"
 
     End Sub
 
-    Private Sub txtUAP_P_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtNAP.Validating
+    Private Sub txtUAP_P_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtUap_P.Validating
         txtUap_P.Text = "00"
 
     End Sub
 
-    Private Sub txtUAP_R_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtNAP.Validating
+    Private Sub txtUAP_R_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtUap_R.Validating
         txtUap_R.Text = "00"
 
     End Sub
@@ -557,7 +557,7 @@ Partial Public Class frmBNConfig
 
                 End If
 
-                btnPredeterminar1.BackColor = Color.Gold
+                btnPredeterminar0.BackColor = Color.Gold
             End If
         End If
 
