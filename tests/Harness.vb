@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports BluePelvevo3000
-
 ''' <summary>
 ''' Opens the program's own window in a temporary working directory that holds the data files and
 ''' a csr0.psr module store written by the test, and answers its message boxes.

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Res = BluePelvevo3000.My.Resources.Resource
 
 ''' <summary>The screen's own jobs, on a connected module.</summary>
