@@ -4,15 +4,6 @@
 ''' </summary>
 Public MustInherit Class Harness
 
-    ' A BN pilot module: PS key or "pio" = words, as TestEngine stores them.
-    Private Shared ReadOnly Sample As New Dictionary(Of String, String) From {
-        {"&0001", "003C 5A01 0000 1D27"}, {"&025E", "4E42 3033 3030 5020 2043 5F76"},
-        {"&028C", "0005"}, {"&028D", "0008"}, {"&028E", "000A"}, {"&028F", "0003"}, {"&0290", "000F"},
-        {"&0291", "0006"}, {"&0292", "0009"}, {"&0293", "0011 0022 0033"}, {"&0294", "01A0 01B0"},
-        {"&0295", "1100 2200 3300 4400"}, {"&0296", "003C 5A02 0000 1D27"}, {"&0297", "003C 5A03 0000 1D27"},
-        {"&0299", "0000"}, {"&02A2", "0F3C"}, {"&02A8", "2E32 3031"}, {"&035B", "0031 0032 0033 0034"},
-        {"pio", "0000 0000"}}
-
     ' The RL module's changes to the sample: PIO value bit 16, transmission, levels of preset 2.
     Protected Shared ReadOnly RL() As String = {"pio=0000 0010", "&029A=0002", "&0291=0005", "&028D=0007",
         "&028E=0009", "&028F=0006", "&0290=000E"}
@@ -40,9 +31,12 @@ Public MustInherit Class Harness
         Directory.Delete(workDir, True)
     End Sub
 
-    ''' <summary>Writes csr0.psr: the sample module with "key=words" lines changed ("key=" removes).</summary>
+    ''' <summary>
+    ''' Writes csr0.psr: the sample BN pilot module that the build copies beside the tests, with
+    ''' "key=words" lines changed ("key=" removes).
+    ''' </summary>
     Protected Sub PlugModule(ParamArray changes() As String)
-        Dim store As New Dictionary(Of String, String)(Sample)
+        Dim store As Dictionary(Of String, String) = ReadStore(Path.Combine(TestContext.CurrentContext.TestDirectory, "csr0.psr"))
         For Each change As String In changes
             Dim parts() As String = change.Split("="c)
             If parts(1) = "" Then store.Remove(parts(0)) Else store(parts(0)) = parts(1)
@@ -52,10 +46,14 @@ Public MustInherit Class Harness
 
     ''' <summary>The words of a PS key in csr0.psr, Nothing when it is not there.</summary>
     Protected Function Stored(ByVal key As String) As String
-        For Each line As String In File.ReadAllLines("csr0.psr")
-            If line.StartsWith(key & " = ") Then Return line.Substring(key.Length + 3)
-        Next
-        Return Nothing
+        Dim words As String = Nothing
+        ReadStore("csr0.psr").TryGetValue(key, words)
+        Return words
+    End Function
+
+    ''' <summary>A store file's lines "key = words" (PS key or pio), by key.</summary>
+    Private Shared Function ReadStore(ByVal file As String) As Dictionary(Of String, String)
+        Return IO.File.ReadAllLines(file).Select(Function(line) line.Split("="c)).ToDictionary(Function(p) p(0).Trim(), Function(p) p(1).Trim())
     End Function
 
     ''' <summary>The window as Main makes it, shown.</summary>
