@@ -540,6 +540,11 @@ Salir_ConectaUSB:
                     barVolumen_HF.Top = 156
                     Val_vol_HF.Top = 158
                     'mic gain
+                    LblMIC_gain.Text = "Mic Gain"
+                    LblMIC_gain.ForeColor = LblTotal_gain.ForeColor
+                    LblMIC_gain.Top = 199
+                    barMIC_GAIN.Top = 192
+                    Val_Mic_Gain.Top = 194
                     LblMIC_gain.Visible = True
                     barMIC_GAIN.Visible = True
                     barMIC_GAIN.Enabled = False

@@ -90,8 +90,8 @@ Partial Public Class frmBNConfig
 
         LeerBTAddress()
         LeerTipoModulo()
-        ' A new device skips reading its levels and loads preset 1 instead. That still asks the
-        ' user to confirm before anything is applied.
+        ' A new device skips reading its levels and loads preset 1 instead, when its file is there.
+        ' That still asks the user to confirm before anything is applied.
         If nuevo_dispositivo = 0 Then
             If tipo_dispositivo = 2 Then
                 LeerTipoTransmision()
@@ -111,7 +111,7 @@ Partial Public Class frmBNConfig
             LeerValor(3, barVolumen_HF)
             LeerValor(4, barVolumen_PELVEVO)
             LeerValor(5, barSIDETONE)
-        Else
+        ElseIf Dir(System.Environment.CurrentDirectory & "\BN3000_preset1.xml") <> "" Then
             ' btnRead is passed as the sender. The handler does not use the sender.
             btnPredeterminar1_Click(btnRead, e)
         End If
@@ -216,7 +216,7 @@ Partial Public Class frmBNConfig
         EscribirValor(6, barMIC_GAIN)
 
 
-        ' The warning and wait cursor are cleared only when the warm reset succeeds.
+        ' The warning is cleared only when the warm reset succeeds.
         Resultado = TestEngine.bccmdSetWarmReset(TEHandler, 1500)
 
         If Resultado = 1 Then
@@ -224,6 +224,7 @@ Partial Public Class frmBNConfig
             Me.Cursor = Cursors.Default
             LblWarning.Visible = False
         Else
+            Me.Cursor = Cursors.Default
             MsgBox("Error Reset")
         End If
 
@@ -562,6 +563,8 @@ Partial Public Class frmBNConfig
         End If
 
 
+        xmlFilePW.Close()
+        xmlFileCVC.Close()
     End Sub
 
 
@@ -602,6 +605,8 @@ Partial Public Class frmBNConfig
             End If
         End If
 
+        xmlFilePW.Close()
+        xmlFileCVC.Close()
     End Sub
 
     Private Sub btnPredeterminar2_Click(sender As System.Object, ByVal e As System.EventArgs) Handles btnPredeterminar2.Click
@@ -639,6 +644,8 @@ Partial Public Class frmBNConfig
                 btnPredeterminar2.BackColor = Color.Gold
             End If
         End If
+        xmlFilePW.Close()
+        xmlFileCVC.Close()
     End Sub
 
 End Class

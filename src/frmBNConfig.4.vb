@@ -48,6 +48,8 @@ Partial Public Class frmBNConfig
 
             End If
         End If
+        reader_BN3000.Close()
+        reader_BN3000_CVC.Close()
     End Sub
 
     ''' <summary>
@@ -302,7 +304,8 @@ Partial Public Class frmBNConfig
         For i = 0 To (numArray - 1)
             ' The separator at offset i * 5 + 4 is never read, so any single character can serve
             ' as separator.
-            Dim temp As Integer = Val("&H" + cadena.Substring(i * 5, 4)) 'CONVERTIMOS DE STRING A INTERGER 
+            ' Val reads four hex digits as a signed 16-bit value, so the mask gives back 8000..FFFF.
+            Dim temp As Integer = Val("&H" + cadena.Substring(i * 5, 4)) And &HFFFF 'CONVERTIMOS DE STRING A INTERGER 
             DataCVC(i) = CType(temp, UShort)
         Next i
 
@@ -311,11 +314,13 @@ Partial Public Class frmBNConfig
     ''' <summary>
     ''' Copies the text of PSKEY_USR09, PSKEY_USR10 and PSKEY_USR11 into the cvc_xml_pskey fields. A
     ''' key missing from the file leaves its field holding the value from the last file read. If an
-    ''' element appears twice, the later one wins.
+    ''' element appears twice, the later one wins. The reader is closed when done.
     ''' </summary>
     Private Sub leerxmlCVC(ByVal reader As XmlReader)
 
-        Do While reader.Read
+        ' ReadEndElement leaves the reader on the next node, so a start tag there is taken before
+        ' reading on.
+        Do While reader.IsStartElement() OrElse reader.Read
             Dim elemento As String = reader.Name
             Select Case elemento
 
@@ -338,9 +343,10 @@ Partial Public Class frmBNConfig
                     reader.ReadEndElement()
 
                 Case Else
-                    reader.MoveToElement.ToString()
+                    reader.Read()
             End Select
         Loop
+        reader.Close()
 
     End Sub
 
@@ -351,7 +357,7 @@ Partial Public Class frmBNConfig
     ''' </summary>
     Private Sub leerxmlPiloto_Copiloto(ByVal reader As XmlReader, ByVal readerCVC As XmlReader, ByVal i As Short)
 
-        Do While reader.Read
+        Do While reader.IsStartElement() OrElse reader.Read
 
             Dim elemento As String = reader.Name
 
@@ -398,7 +404,7 @@ Partial Public Class frmBNConfig
                     reader.ReadEndElement()
 
                 Case Else
-                    reader.MoveToElement.ToString()
+                    reader.Read()
             End Select
         Loop
         reader.Close()
@@ -413,7 +419,7 @@ Partial Public Class frmBNConfig
     ''' </summary>
     Private Sub leerxmlRadio(ByVal reader As XmlReader, ByVal readerCVC As XmlReader, ByVal i As Short)
 
-        Do While reader.Read
+        Do While reader.IsStartElement() OrElse reader.Read
             Dim elemento As String = reader.Name
             Select Case elemento
 
@@ -450,7 +456,7 @@ Partial Public Class frmBNConfig
                     reader.ReadEndElement()
 
                 Case Else
-                    reader.MoveToElement.ToString()
+                    reader.Read()
 
             End Select
         Loop
@@ -612,8 +618,9 @@ Partial Public Class frmBNConfig
         '-----PILOTO
 
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset0.xml"
-        Dim myXmlReader As XmlReader = XmlReader.Create(ruta_preset)
-        If (Dir(ruta_preset) <> "" And (leerPresetPC(myXmlReader))) Then
+        ' A missing file is not opened and leaves the colours unchanged.
+        Dim myXmlReader As XmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(myXmlReader))) Then
             btnPredeterminar0.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
@@ -622,8 +629,8 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset1.xml"
-        myXmlReader = XmlReader.Create(ruta_preset)
-        If (Dir(ruta_preset) <> "" And (leerPresetPC(myXmlReader))) Then
+        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(myXmlReader))) Then
             btnPredeterminar1.BackColor = System.Drawing.Color.Gold
             btnPredeterminar0.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
@@ -632,8 +639,8 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset2.xml"
-        myXmlReader = XmlReader.Create(ruta_preset)
-        If (Dir(ruta_preset) <> "" And (leerPresetPC(myXmlReader))) Then
+        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(myXmlReader))) Then
             btnPredeterminar2.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar0.BackColor = System.Drawing.Color.DarkGray
@@ -642,8 +649,8 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset3.xml"
-        myXmlReader = XmlReader.Create(ruta_preset)
-        If (Dir(ruta_preset) <> "" And (leerPresetPC(myXmlReader))) Then
+        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(myXmlReader))) Then
             btnPredeterminar3.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
@@ -664,8 +671,9 @@ Partial Public Class frmBNConfig
         '-----PILOTO
 
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset0.xml"
-        Dim myXmlReader As XmlReader = XmlReader.Create(ruta_preset)
-        If (Dir(ruta_preset) <> "" And (leerPresetRL(myXmlReader))) Then
+        ' A missing file is not opened and leaves the colours unchanged.
+        Dim myXmlReader As XmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(myXmlReader))) Then
             btnPredeterminar0.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
@@ -674,8 +682,8 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset1.xml"
-        myXmlReader = XmlReader.Create(ruta_preset)
-        If (Dir(ruta_preset) <> "" And (leerPresetRL(myXmlReader))) Then
+        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(myXmlReader))) Then
             btnPredeterminar1.BackColor = System.Drawing.Color.Gold
             btnPredeterminar0.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
@@ -684,8 +692,8 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset2.xml"
-        myXmlReader = XmlReader.Create(ruta_preset)
-        If (Dir(ruta_preset) <> "" And (leerPresetRL(myXmlReader))) Then
+        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(myXmlReader))) Then
             btnPredeterminar2.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar0.BackColor = System.Drawing.Color.DarkGray
@@ -694,8 +702,8 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset3.xml"
-        myXmlReader = XmlReader.Create(ruta_preset)
-        If (Dir(ruta_preset) <> "" And (leerPresetRL(myXmlReader))) Then
+        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(myXmlReader))) Then
             btnPredeterminar3.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray

@@ -42,7 +42,9 @@ Partial Public Class frmBNConfig
   Public Function leerPresetPC(reader As XmlReader) As Boolean
 
     Dim coincide As Boolean = True
-    While (reader.Read())
+    ' ReadEndElement leaves the reader on the next node, so a start tag there is taken before
+    ' reading on.
+    While (reader.IsStartElement() OrElse reader.Read())
       Select Case (reader.Name)
         Case "VOLUMEN_PELVEVO"
           reader.ReadStartElement("VOLUMEN_PELVEVO")
@@ -97,7 +99,7 @@ Partial Public Class frmBNConfig
             reader.ReadEndElement()
           End If
         Case Else
-          reader.MoveToElement.ToString()
+          reader.Read()
       End Select
     End While
     reader.Close()
@@ -112,7 +114,7 @@ Partial Public Class frmBNConfig
   Public Function leerPresetRL(reader As XmlReader) As Boolean
 
     Dim coincide As Boolean = True
-    While (reader.Read())
+    While (reader.IsStartElement() OrElse reader.Read())
       Select Case (reader.Name)
         Case "BN3000PIN_MOVIL"
           reader.ReadStartElement("BN3000PIN_MOVIL")
@@ -161,7 +163,7 @@ Partial Public Class frmBNConfig
             reader.ReadEndElement()
           End If
         Case Else
-          reader.MoveToElement.ToString()
+          reader.Read()
       End Select
     End While
     reader.Close()

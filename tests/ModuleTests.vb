@@ -13,6 +13,7 @@ Public Class ModuleTests
     End Sub
 
     <Test> Public Sub ConnectReadsPilotModule()
+        File.Delete("BN3000_preset3.xml")
         Connect()
         CollectionAssert.IsEmpty(Messages)
         Assert.AreEqual({"3C5A01", "00", "1D27"}, {form.txtLAP.Text, form.txtUAP.Text, form.txtNAP.Text})
@@ -29,7 +30,7 @@ Public Class ModuleTests
         Assert.AreEqual({Color.DarkGray, Color.DarkGray, Color.Gold, Color.DarkGray}, {form.btnPredeterminar0.BackColor,
             form.btnPredeterminar1.BackColor, form.btnPredeterminar2.BackColor, form.btnPredeterminar3.BackColor})
         Assert.AreEqual({Color.DarkGray, Color.Gold, Color.DarkGray}, {form.lblCVC1.BackColor, form.lblCVC2.BackColor, form.lblCVC3.BackColor})
-        Assert.IsFalse(form.btnConectar.Visible)
+        Assert.IsFalse(form.btnConectar.Visible Or form.btnPredeterminar3.Enabled)
         Assert.IsTrue(form.btnDescon.Visible And form.btnRead.Enabled And form.btnSet.Enabled)
     End Sub
 
@@ -52,6 +53,9 @@ Public Class ModuleTests
         StringAssert.StartsWith(Res.MSG_DEFAULT1_1, Messages(1))
         Assert.AreEqual({"", "00", "1D27", "1111"}, {form.txtLAP.Text, form.txtUAP.Text, form.txtNAP.Text, form.txtPIN.Text})
         Assert.AreEqual(Color.Gold, form.btnPredeterminar1.BackColor)
+        File.Delete("BN3000_preset1.xml")
+        Answer(Sub() form.btnRead.PerformClick())
+        CollectionAssert.AreEqual({Res.MSG_BTNEW}, Messages.Skip(2))
     End Sub
 
     <Test> Public Sub ReadOfCopilotModuleMarksItsPreset()

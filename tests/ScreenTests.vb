@@ -103,6 +103,14 @@ Public Class ScreenTests
         form.txtPIN.Text = "2222"
         Answer(Sub() Click(form.btnPredeterminar1), MsgBoxResult.No)
         Assert.AreEqual({"2222", 14}, {form.txtPIN.Text, form.barVolumen_PELVEVO.Value})
+        ' A file written without whitespace between its elements.
+        File.WriteAllText("BN3000_preset1.xml", "<BN3000><BN3000PIN_MOVIL>7777</BN3000PIN_MOVIL><VOLUMEN_PELVEVO>4</VOLUMEN_PELVEVO><VOLUMEN_HF>5</VOLUMEN_HF></BN3000>")
+        Answer(Sub() Click(form.btnPredeterminar1), MsgBoxResult.Yes)
+        Assert.AreEqual({"7777", 4, 5}, {form.txtPIN.Text, form.barVolumen_PELVEVO.Value, form.barVolumen_HF.Value})
+        form.btnPredeterminar1.BackColor = Color.DarkGray
+        Answer(Sub() form.btnSet.PerformClick())
+        Answer(Sub() form.btnRead.PerformClick())
+        Assert.AreEqual(Color.Gold, form.btnPredeterminar1.BackColor)
     End Sub
 
     <Test> Public Sub PresetOfRadioLinkModuleLoadsRadioElements()
@@ -120,6 +128,10 @@ Public Class ScreenTests
         Assert.IsTrue(form.lblCVC2.Enabled)
         Answer(Sub() form.btnSet.PerformClick())
         Assert.AreEqual({"0001 0002 0003", "00A0 00B0", "1000 2000 3000 4000"}, {Stored("&0293"), Stored("&0294"), Stored("&0295")})
+        File.WriteAllText("BN3000_cvc3.xml", "<BN3000><PSKEY_USR09>7FFF 8000 FFFF</PSKEY_USR09><PSKEY_USR10>0</PSKEY_USR10><PSKEY_USR11>0</PSKEY_USR11></BN3000>")
+        Click(form.lblCVC3)
+        Answer(Sub() form.btnSet.PerformClick())
+        Assert.AreEqual({"7FFF 8000 FFFF", Nothing, Nothing}, {Stored("&0293"), Stored("&0294"), Stored("&0295")})
     End Sub
 
     <Test> Public Sub CvcHelpShowsEachFiltersFigures()
