@@ -218,13 +218,12 @@ Partial Public Class frmBNConfig
 
         ' The warning is cleared only when the warm reset succeeds.
         Resultado = TestEngine.bccmdSetWarmReset(TEHandler, 1500)
+        Me.Cursor = Cursors.Default
 
         If Resultado = 1 Then
 
-            Me.Cursor = Cursors.Default
             LblWarning.Visible = False
         Else
-            Me.Cursor = Cursors.Default
             MsgBox("Error Reset")
         End If
 

@@ -619,8 +619,7 @@ Partial Public Class frmBNConfig
 
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset0.xml"
         ' A missing file is not opened and leaves the colours unchanged.
-        Dim myXmlReader As XmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
-        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(myXmlReader))) Then
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar0.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
@@ -629,8 +628,7 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset1.xml"
-        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
-        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(myXmlReader))) Then
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar1.BackColor = System.Drawing.Color.Gold
             btnPredeterminar0.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
@@ -639,8 +637,7 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset2.xml"
-        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
-        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(myXmlReader))) Then
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar2.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar0.BackColor = System.Drawing.Color.DarkGray
@@ -649,8 +646,7 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset3.xml"
-        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
-        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(myXmlReader))) Then
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar3.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
@@ -672,8 +668,7 @@ Partial Public Class frmBNConfig
 
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset0.xml"
         ' A missing file is not opened and leaves the colours unchanged.
-        Dim myXmlReader As XmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
-        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(myXmlReader))) Then
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar0.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
@@ -682,8 +677,7 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset1.xml"
-        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
-        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(myXmlReader))) Then
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar1.BackColor = System.Drawing.Color.Gold
             btnPredeterminar0.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
@@ -692,8 +686,7 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset2.xml"
-        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
-        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(myXmlReader))) Then
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar2.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar0.BackColor = System.Drawing.Color.DarkGray
@@ -702,8 +695,7 @@ Partial Public Class frmBNConfig
 
         exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset3.xml"
-        myXmlReader = If(Dir(ruta_preset) <> "", XmlReader.Create(ruta_preset), Nothing)
-        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(myXmlReader))) Then
+        If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar3.BackColor = System.Drawing.Color.Gold
             btnPredeterminar1.BackColor = System.Drawing.Color.DarkGray
             btnPredeterminar2.BackColor = System.Drawing.Color.DarkGray
