@@ -18,7 +18,7 @@ Partial Public Class frmBNConfig
         Dim archivo_BN3000 As String = System.Environment.CurrentDirectory + "\BN3000.xml"
 
         Dim reader_BN3000 As XmlReader = XmlReader.Create(archivo_BN3000)
-        Dim reader_BN3000_CVC As XmlReader = XmlReader.Create(archivo_Directorio)
+        Dim reader_preset As XmlReader = XmlReader.Create(archivo_Directorio)
 
         Dim resp As MsgBoxResult = MsgBox(My.Resources.Resource.MSG_DEFAULT1_3 + vbCr + My.Resources.Resource.MSG_DEFAULT2 + vbCr + My.Resources.Resource.MSG_DEFAULT3, MsgBoxStyle.YesNo, My.Resources.Resource.MSG_ATENCION)
         If resp = vbYes Then
@@ -37,11 +37,11 @@ Partial Public Class frmBNConfig
                     lblRadio.BackColor = System.Drawing.Color.Gold
                     ' The preset file reader goes in the first parameter, which is the one parsed,
                     ' so the preset file's elements fill the controls.
-                    leerxmlRadio(reader_BN3000_CVC, reader_BN3000, 1)
+                    leerxmlRadio(reader_preset, reader_BN3000, 1)
 
                 Else
                     lblRadio.BackColor = System.Drawing.Color.SlateGray
-                    leerxmlPiloto_Copiloto(reader_BN3000_CVC, reader_BN3000, 1)
+                    leerxmlPiloto_Copiloto(reader_preset, reader_BN3000, 1)
                 End If
 
                 btnPredeterminar3.BackColor = System.Drawing.Color.Gold
@@ -49,7 +49,7 @@ Partial Public Class frmBNConfig
             End If
         End If
         reader_BN3000.Close()
-        reader_BN3000_CVC.Close()
+        reader_preset.Close()
     End Sub
 
     ''' <summary>
@@ -517,7 +517,7 @@ Partial Public Class frmBNConfig
     ''' Only LinkData starting with "www" goes to Process.Start, which opens it with the shell's
     ''' default handler; any other value is only shown in a message box.
     ''' </summary>
-    Private Sub llinkDFU_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkDFU.LinkClicked
+    Private Sub linkDFU_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkDFU.LinkClicked
 
         ' Determine which link was clicked within the LinkLabel.
         Me.linkDFU.Links(linkDFU.Links.IndexOf(e.Link)).Visited = True

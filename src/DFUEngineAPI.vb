@@ -1,7 +1,7 @@
 Option Strict Off
 
 
-Module FDUEngineAPI
+Module DFUEngineAPI
     Public Declare Sub InitDLL Lib "DFUEngine.dll" ()
     Public Declare Sub DFUEngine Lib "DFUEngine.dll" ()
     ''' <summary>
