@@ -44,11 +44,11 @@ Partial Public Class frmBNConfig
         Me.Cursor = Cursors.WaitCursor
         WebBrowser1.Refresh()
         'START TEST ENGINE
-        TEHandler = TestEngine.openTestEngine(2, Device0, 0, 1000, usbTimeOut)
+        TEHandler = TestEngine.openTestEngine(transportUSB, Device0, 0, 1000, usbTimeOut)
         ' openTestEngine returns 0 when the device cannot be opened; nothing else changes in that
         ' case.
         If TEHandler = 0 Then
-            MsgBox(My.Resources.Resource.MSG_DEVICENOTREADY & " \\.\csr0")
+            MsgBox(My.Resources.Resource.MSG_DEVICENOTREADY & " " & Device0)
             GoTo Salir_ConectaUSB
         End If
 
@@ -116,59 +116,59 @@ Salir_ConectaUSB:
 
 
         Select Case PSKey
-            Case 1
+            Case PSKEY_BDADDR
                 Return "BT. ADDRESS"
-            Case 859
+            Case PSKEY_FIXED_PIN
                 Return "MOVIL PIN"
-            Case 0
+            Case PS_KEY_PIN_PAIRING
                 Return "PS_KEY_PIN_PAIRING"
-            Case 502
+            Case PSKEY_ANA_FTRIM
                 Return "FREC. TRIM"
-            Case 15
+            Case PS_KEY_MODULO
                 Return "MODULE KIND"
-            Case 16
+            Case PS_KEY_TRANS
                 Return "COM. MODE"
-            Case 32767
+            Case ESTADO_BATERIA
                 Return "BATTERY STATE"
-            Case 12
+            Case PS_KEY_REMOTO_ADDR
                 Return "REMOTE ADDRESS"
-            Case 13
+            Case PS_KEY_RADIO_ADDR
                 Return "RADIO ADDRESS"
-            Case 17
+            Case PS_LAST_AG_USED_0
                 Return "MOBILE ADDRESS 0"
-            Case 18
+            Case PS_LAST_AG_USED_1
                 Return "MOBILE ADDRESS 1"
-            Case 19
+            Case PS_LAST_AG_USED_2
                 Return "MOBILE ADDRESS 2"
-            Case 20
+            Case PS_LAST_AG_USED_3
                 Return "MOBILE ADDRESS 3"
-            Case 21
+            Case PS_LAST_AG_USED_4
                 Return "MOBILE ADDRESS 4"
-            Case 22
+            Case PS_LAST_AG_ORDER
                 Return "MOBILE ORDER"
-            Case 4
+            Case PS_KEY_VOLUMEN_PELVEVO
                 Return "VOLUME PELVEVO"
-            Case 2
+            Case PS_KEY_VOLUMEN_TONO
                 Return "VOLUME TONE"
-            Case 3
+            Case PS_KEY_VOLUMEN_HF
                 Return "VOLUME HF"
-            Case 7
+            Case PS_KEY_VOX
                 Return "VOX LEVEL(PC)/SOUND VOLUME(RL)"
-            Case 5
+            Case PS_KEY_SIDETONE
                 Return "SIDETONE LEVEL"
-            Case 6
+            Case PS_KEY_MIC_GAIN
                 Return "MIC GAIN"
-            Case 8
+            Case PS_KEY_TOTAL_GAIN
                 Return "TOTAL GAIN"
-            Case 606, 607, 30
+            Case PSKEY_MOD_MANUF0, PSKEY_MOD_MANUF1, PS_KEY_FIRMWARE
                 Return "FIRM. VERSION"
-            Case 28
+            Case PS_KEY_CVC_LICENSE
                 Return "CVC LICENSE"
-            Case 9
+            Case PS_KEY_CVC_9
                 Return "CVC CONFIG1"
-            Case 10
+            Case PS_KEY_CVC_10
                 Return "CVC CONFIG2"
-            Case 11
+            Case PS_KEY_CVC_11
                 Return "CVC CONFIG3"
             Case Else
                 Return "NO VALOR"
@@ -182,7 +182,7 @@ Salir_ConectaUSB:
 
         ' Key 12 fills the P boxes and any other key fills the R boxes, reading up to 20 words.
         Resultado = TestEngine.psReadUsrValue(TEHandler, CType(Valor, UShort), 20, Leng, Data)
-        If Valor = 12 Then
+        If Valor = PS_KEY_REMOTO_ADDR Then
             CalcYLeeAddress(txtLap_P, txtUap_P, txtNap_P)
         Else
             CalcYLeeAddress(txtLap_R, txtUap_R, txtNap_R)
@@ -266,19 +266,19 @@ Salir_ConectaUSB:
             ' value is only reported and the bar keeps its old position.
             If Data(0) <= Barra.Maximum And Data(0) >= Barra.Minimum Then
                 Select Case Valor
-                    Case 2 ' volumen tono
+                    Case PS_KEY_VOLUMEN_TONO
                         valor_vol_tono = Data(0)
-                    Case 3 'Vol HF 3
+                    Case PS_KEY_VOLUMEN_HF
                         valor_HF = Data(0)
-                    Case 4 ' vol pelvevo 4
+                    Case PS_KEY_VOLUMEN_PELVEVO
                         valor_vol_pelvevo = Data(0)
-                    Case 5 'sidetone 5
+                    Case PS_KEY_SIDETONE
                         valor_sidetone = Data(0)
-                    Case 6 'mic gain 6
+                    Case PS_KEY_MIC_GAIN
                         valor_MIC = Data(0)
-                    Case 7
+                    Case PS_KEY_VOX
                         valor_VOX = Data(0)
-                    Case 8
+                    Case PS_KEY_TOTAL_GAIN
                         valor_TOTAL = Data(0)
 
                 End Select
@@ -351,7 +351,7 @@ Salir_ConectaUSB:
             txtUAP.Text = ""
             txtLAP.Text = ""
             txtNAP.Text = ""
-            MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(1))
+            MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(PSKEY_BDADDR))
         End If
 
         txtUAP.Modified = False
@@ -363,7 +363,7 @@ Salir_ConectaUSB:
     Private Sub LeerPIN()
 
         'dispositivo (no movil)
-        Resultado = TestEngine.psRead(TEHandler, 859, 0, 20, Data, Leng)
+        Resultado = TestEngine.psRead(TEHandler, PSKEY_FIXED_PIN, PS_STORES_DEFAULT, 20, Data, Leng)
         If Resultado = 1 Then
             txtPIN.Text = ""
             ' Each word holds one character code; words 49, 50, 51, 52 read as "1234".
@@ -372,7 +372,7 @@ Salir_ConectaUSB:
             Next
         Else
             txtPIN.Text = ""
-            MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(859))
+            MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(PSKEY_FIXED_PIN))
 
         End If
         txtPIN.Modified = False
@@ -393,11 +393,11 @@ Salir_ConectaUSB:
                 Caracter = CChar(Mid(txtPIN.Text, I + 1, 1))
                 Data(I) = Asc(Caracter)
             Next
-            Resultado = TestEngine.psWrite(TEHandler, 859, 0, I, Data)
+            Resultado = TestEngine.psWrite(TEHandler, PSKEY_FIXED_PIN, PS_STORES_DEFAULT, I, Data)
             If Resultado = 1 Then
                 txtPIN.Modified = False
             Else
-                MsgBox(My.Resources.Resource.MSG_WRITEFAIL & PSKeyEnLetra(859))
+                MsgBox(My.Resources.Resource.MSG_WRITEFAIL & PSKeyEnLetra(PSKEY_FIXED_PIN))
             End If
         End If
 
@@ -416,7 +416,7 @@ Salir_ConectaUSB:
                 GrupoPC.Visible = False
                 lblRadio.Visible = True
                 ' 2 is the same code EscribirTipoModulo writes to key 15 for the radio role.
-                tipo_dispositivo = 2
+                tipo_dispositivo = TipoModulo.Radio
                 grpTipoTrans.Enabled = True
                 panelComunicacion.Enabled = True
                 grpTipoTrans.Visible = True
@@ -494,7 +494,7 @@ Salir_ConectaUSB:
             Else
                 ' Modulo BN =======================================================================
 
-                Resultado = TestEngine.psReadUsrValue(TEHandler, 15, 20, Leng, Data)
+                Resultado = TestEngine.psReadUsrValue(TEHandler, PS_KEY_MODULO, 20, Leng, Data)
                 If Resultado = 1 Then
                     'labels de cvc activos
                     lblCVC1.Visible = True
@@ -576,11 +576,11 @@ Salir_ConectaUSB:
                     tipo_dispositivo = Data(0)
 
                     Select Case Data(0)
-                        Case 0
+                        Case TipoModulo.Piloto
                             lblPilot_Click(Me, e)
                             lblCopilot.Enabled = True
                             lblRadio.Enabled = False
-                        Case 1
+                        Case TipoModulo.Copiloto
                             lblCopilot_Click(Me, e)
                             lblPilot.Enabled = True
                             lblRadio.Enabled = False
@@ -589,11 +589,11 @@ Salir_ConectaUSB:
 
                     'comprobar si se cargo un archivo ya
                     ReDim DataCVC(60)
-                    LeerValorCVC(9)
+                    LeerValorCVC(PS_KEY_CVC_9)
                     cvc_pskey9 = LTrim(cvc_pskey)
-                    LeerValorCVC(10)
+                    LeerValorCVC(PS_KEY_CVC_10)
                     cvc_pskey10 = LTrim(cvc_pskey)
-                    LeerValorCVC(11)
+                    LeerValorCVC(PS_KEY_CVC_11)
                     cvc_pskey11 = LTrim(cvc_pskey)
 
                     lblCVC1.BackColor = Color.DarkGray
@@ -690,7 +690,7 @@ Salir_ConectaUSB:
             End If
 
         Else
-            MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(15))
+            MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(PS_KEY_MODULO))
         End If
 
     End Function
@@ -700,40 +700,40 @@ Salir_ConectaUSB:
         ' The gold back colour of the role labels is the selection state, so the colours set on
         ' read and click decide what gets written.
         If lblPilot.BackColor = Color.Gold Then
-            Data(0) = 0
+            Data(0) = TipoModulo.Piloto
         ElseIf lblCopilot.BackColor = Color.Gold Then
-            Data(0) = 1
+            Data(0) = TipoModulo.Copiloto
         ElseIf lblRadio.BackColor = Color.Gold Then
-            Data(0) = 2
+            Data(0) = TipoModulo.Radio
             ' The radio role also writes the transmission mode (key 16) before the role itself is
             ' written.
             EscribirTipoTransmision()
         End If
 
 
-        Resultado = TestEngine.psWriteUsrValue(TEHandler, 15, 1, Data)
+        Resultado = TestEngine.psWriteUsrValue(TEHandler, PS_KEY_MODULO, 1, Data)
         If Resultado <> 1 Then
-            MsgBox(My.Resources.Resource.MSG_WRITEFAIL & PSKeyEnLetra(15))
+            MsgBox(My.Resources.Resource.MSG_WRITEFAIL & PSKeyEnLetra(PS_KEY_MODULO))
         End If
 
     End Sub
 
     Private Sub LeerTipoTransmision()
-        Resultado = TestEngine.psReadUsrValue(TEHandler, CType(16, UShort), 20, Leng, Data)
+        Resultado = TestEngine.psReadUsrValue(TEHandler, PS_KEY_TRANS, 20, Leng, Data)
         If Resultado = 1 Then
             grpTipoTrans.Enabled = True
             ' 0 free, 1 priority, 2 private. Other values leave the radio buttons as they were.
             Select Case Data(0)
-                Case 0
+                Case TipoTransmision.Libre
                     rbuFree.Checked = True
-                Case 1
+                Case TipoTransmision.Prioridad
                     rbuPriority.Checked = True
-                Case 2
+                Case TipoTransmision.Privada
                     rbuPrivate.Checked = True
             End Select
         Else
 
-            MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(16))
+            MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(PS_KEY_TRANS))
         End If
     End Sub
 
@@ -742,15 +742,15 @@ Salir_ConectaUSB:
         Dim Valor(1) As UShort
 
         If rbuFree.Checked Then
-            Valor(0) = 0
+            Valor(0) = TipoTransmision.Libre
         ElseIf rbuPriority.Checked Then
-            Valor(0) = 1
+            Valor(0) = TipoTransmision.Prioridad
         ElseIf rbuPrivate.Checked Then
-            Valor(0) = 2
+            Valor(0) = TipoTransmision.Privada
         End If
 
-        If TestEngine.psWriteUsrValue(TEHandler, 16, 1, Valor) <> 1 Then
-            MsgBox(msgWriteFail & PSKeyEnLetra(16))
+        If TestEngine.psWriteUsrValue(TEHandler, PS_KEY_TRANS, 1, Valor) <> 1 Then
+            MsgBox(msgWriteFail & PSKeyEnLetra(PS_KEY_TRANS))
         End If
 
     End Sub

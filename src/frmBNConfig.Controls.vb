@@ -2,7 +2,7 @@ Partial Public Class frmBNConfig
     Inherits System.Windows.Forms.Form
 
     Private Sub LeerCargaBateria()
-        Resultado = TestEngine.psReadUsrValue(TEHandler, 24, 20, Leng, Data)
+        Resultado = TestEngine.psReadUsrValue(TEHandler, PS_KEY_BATT_LEVEL, 20, Leng, Data)
         If Resultado = 1 Then
             LblBatt.Text = ""
 
@@ -28,7 +28,7 @@ Partial Public Class frmBNConfig
             ' A reading of 0 counts as a failed read even though the branches above already mapped
             ' it to 0. In that case BatLevel.Value is not updated.
             If (Data(0) = 0) Then
-                MsgBox(msgReadFail + PSKeyEnLetra(32767))
+                MsgBox(msgReadFail + PSKeyEnLetra(ESTADO_BATERIA))
                 LblBatt.Text = "--%"
             Else
                 ' LblBatt.Text still holds the bare number here and is converted implicitly, so
@@ -49,7 +49,7 @@ Partial Public Class frmBNConfig
             End If
 
         Else
-            MsgBox(msgReadFail + PSKeyEnLetra(32767))
+            MsgBox(msgReadFail + PSKeyEnLetra(ESTADO_BATERIA))
         End If
 
     End Sub
@@ -93,33 +93,33 @@ Partial Public Class frmBNConfig
         ' A new device skips reading its levels and loads preset 1 instead, when its file is there.
         ' That still asks the user to confirm before anything is applied.
         If nuevo_dispositivo = 0 Then
-            If tipo_dispositivo = 2 Then
+            If tipo_dispositivo = TipoModulo.Radio Then
                 LeerTipoTransmision()
-                LeerValor(7, barSonidos)
+                LeerValor(PS_KEY_SONIDOS, barSonidos)
             Else
-                LeerValor(2, barVolumen_Tono)
-                LeerValor(7, barVox)
-                LeerValor(8, barTotal_gain)
+                LeerValor(PS_KEY_VOLUMEN_TONO, barVolumen_Tono)
+                LeerValor(PS_KEY_VOX, barVox)
+                LeerValor(PS_KEY_TOTAL_GAIN, barTotal_gain)
 
-                LeerValor(2, barVolumen_Tono)
+                LeerValor(PS_KEY_VOLUMEN_TONO, barVolumen_Tono)
 
             End If
 
             LeerPIN()
             ' Arreglo para los trackbar
-            LeerValor(6, barMIC_GAIN)
-            LeerValor(3, barVolumen_HF)
-            LeerValor(4, barVolumen_PELVEVO)
-            LeerValor(5, barSIDETONE)
+            LeerValor(PS_KEY_MIC_GAIN, barMIC_GAIN)
+            LeerValor(PS_KEY_VOLUMEN_HF, barVolumen_HF)
+            LeerValor(PS_KEY_VOLUMEN_PELVEVO, barVolumen_PELVEVO)
+            LeerValor(PS_KEY_SIDETONE, barSIDETONE)
         ElseIf Dir(System.Environment.CurrentDirectory & "\BN3000_preset1.xml") <> "" Then
             ' btnRead is passed as the sender. The handler does not use the sender.
             btnPredeterminar1_Click(btnRead, e)
         End If
-        LeerApareo(12, Apareo.Piloto)
-        LeerApareo(13, Apareo.Radio)
+        LeerApareo(PS_KEY_REMOTO_ADDR, Apareo.Piloto)
+        LeerApareo(PS_KEY_RADIO_ADDR, Apareo.Radio)
         LeerCargaBateria()
         panelBarras.Enabled = True
-        Resultado = TestEngine.psRead(TEHandler, 606, 0, 20, Data, Leng)
+        Resultado = TestEngine.psRead(TEHandler, PSKEY_MOD_MANUF0, PS_STORES_DEFAULT, 20, Data, Leng)
 
         If Resultado = 1 Then
             lblVersion.Text = ""
@@ -131,11 +131,11 @@ Partial Public Class frmBNConfig
 
         Else
             lblVersion.Text = ""
-            MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(606))
+            MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(PSKEY_MOD_MANUF0))
         End If
 
         'readbuild BuildManager
-        Resultado = TestEngine.psReadUsrValue(TEHandler, 30, 10, Leng, Data)
+        Resultado = TestEngine.psReadUsrValue(TEHandler, PS_KEY_FIRMWARE, 10, Leng, Data)
 
         ' The build text is appended to the version read above. Key 607 is tried only when user
         ' value 30 fails.
@@ -145,7 +145,7 @@ Partial Public Class frmBNConfig
                 lblVersion.Text = lblVersion.Text & Chr(Data(count) And 255) & Chr(Int(Data(count) / 256))
             Next
         Else
-            Resultado = TestEngine.psRead(TEHandler, 607, 0, 20, Data, Leng)
+            Resultado = TestEngine.psRead(TEHandler, PSKEY_MOD_MANUF1, PS_STORES_DEFAULT, 20, Data, Leng)
 
             If Resultado = 1 Then
                 Label5.Visible = True
@@ -156,7 +156,7 @@ Partial Public Class frmBNConfig
             Else
                 lblVersion.Text = ""
                 Label5.Visible = False
-                MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(30))
+                MsgBox(My.Resources.Resource.MSG_READFAIL & PSKeyEnLetra(PS_KEY_FIRMWARE))
             End If
 
         End If
@@ -185,7 +185,7 @@ Partial Public Class frmBNConfig
 
         ' Types 0 and 1 (pilot and copilot) are compared with the PC presets; only type 2 takes the
         ' radio branch.
-        If tipo_dispositivo <> 2 Then
+        If tipo_dispositivo <> TipoModulo.Radio Then
             getDFUversion("CVC_piloto")
             compararPresetPC()
         Else
@@ -202,18 +202,18 @@ Partial Public Class frmBNConfig
 
         ' Slot 7 holds barVox on pilot/copilot devices and barSonidos on type 2 devices. The same
         ' split is used when reading.
-        If tipo_dispositivo <> 2 Then
-            EscribirValor(2, barVolumen_Tono)
-            EscribirValor(7, barVox)
-            EscribirValor(8, barTotal_gain)
+        If tipo_dispositivo <> TipoModulo.Radio Then
+            EscribirValor(PS_KEY_VOLUMEN_TONO, barVolumen_Tono)
+            EscribirValor(PS_KEY_VOX, barVox)
+            EscribirValor(PS_KEY_TOTAL_GAIN, barTotal_gain)
             EscribirCVC_Values()
         Else
-            EscribirValor(7, barSonidos)
+            EscribirValor(PS_KEY_SONIDOS, barSonidos)
         End If
-        EscribirValor(3, barVolumen_HF)
-        EscribirValor(4, barVolumen_PELVEVO)
-        EscribirValor(5, barSIDETONE)
-        EscribirValor(6, barMIC_GAIN)
+        EscribirValor(PS_KEY_VOLUMEN_HF, barVolumen_HF)
+        EscribirValor(PS_KEY_VOLUMEN_PELVEVO, barVolumen_PELVEVO)
+        EscribirValor(PS_KEY_SIDETONE, barSIDETONE)
+        EscribirValor(PS_KEY_MIC_GAIN, barMIC_GAIN)
 
 
         ' The warning is cleared only when the warm reset succeeds.

@@ -159,17 +159,18 @@ Partial Public Class frmBNConfig
 
                 If cvc_xml_pskey9 = "0" Then         'COMPROBAR SI LA CADENA CVC QUE TENEMOS POR CADA PSKEY ANTERIOR ESTA VACIA
                     'SI ESTA VACIA TENEMOS QUE HACER PSCLEAR
-                    TestEngine.psClear(TEHandler, &H293, 0)
+                    TestEngine.psClear(TEHandler, PSKEY_USR9, PS_STORES_DEFAULT)
 
                 Else
                     ' A text of exactly "0" clears the key and any other text is written. The
-                    ' clear passes &H293 where the write passes 9; the pairs &H293/9, &H294/10 and
-                    ' &H295/11 belong together in all three branches and must change together.
+                    ' clear passes PSKEY_USR9 where the write passes user key PS_KEY_CVC_9; the
+                    ' pairs for 9, 10 and 11 belong together in all three branches and must change
+                    ' together.
                     rellenar_DataCVC(cvc_xml_pskey9)                   'CONVERTIR CADENA CVC EN ARRAY USHORT
                     ' Same count as rellenar_DataCVC computes; if one formula changes, the other
                     ' must change with it.
                     size_Array = Math.Ceiling(cvc_xml_pskey9.Length / 5) 'TAMAÑO DEL ARRAY DE DATOS QUE ME DEMANDA PSWRITEUSRVALUE
-                    TestEngine.psWriteUsrValue(TEHandler, 9, size_Array, DataCVC)
+                    TestEngine.psWriteUsrValue(TEHandler, PS_KEY_CVC_9, size_Array, DataCVC)
                 End If
 
 
@@ -177,21 +178,21 @@ Partial Public Class frmBNConfig
                 ' written. Keys are handled in the order 9, 10, 11.
                 If cvc_xml_pskey10 = "0" Then
                     'SI ESTA VACIA TENEMOS QUE HACER PSCLEAR
-                    TestEngine.psClear(TEHandler, &H294, 0)
+                    TestEngine.psClear(TEHandler, PSKEY_USR10, PS_STORES_DEFAULT)
                 Else
                     rellenar_DataCVC(cvc_xml_pskey10)                   'CONVERTIR CADENA CVC EN ARRAY USHORT
                     size_Array = Math.Ceiling(cvc_xml_pskey10.Length / 5) 'TAMAÑO DEL ARRAY DE DATOS QUE ME DEMANDA PSWRITEUSRVALUE
-                    TestEngine.psWriteUsrValue(TEHandler, 10, size_Array, DataCVC)
+                    TestEngine.psWriteUsrValue(TEHandler, PS_KEY_CVC_10, size_Array, DataCVC)
                 End If
 
 
                 If cvc_xml_pskey11 = "0" Then
                     'SI ESTA VACIA TENEMOS QUE HACER PSCLEAR
-                    TestEngine.psClear(TEHandler, &H295, 0)
+                    TestEngine.psClear(TEHandler, PSKEY_USR11, PS_STORES_DEFAULT)
                 Else
                     rellenar_DataCVC(cvc_xml_pskey11)                   'CONVERTIR CADENA CVC EN ARRAY USHORT
                     size_Array = Math.Ceiling(cvc_xml_pskey11.Length / 5) 'TAMAÑO DEL ARRAY DE DATOS QUE ME DEMANDA PSWRITEUSRVALUE
-                    TestEngine.psWriteUsrValue(TEHandler, 11, size_Array, DataCVC)
+                    TestEngine.psWriteUsrValue(TEHandler, PS_KEY_CVC_11, size_Array, DataCVC)
                 End If
             End If
 
@@ -207,34 +208,34 @@ Partial Public Class frmBNConfig
 
                 If cvc_xml_pskey9 = "0" Then         'COMPROBAR SI LA CADENA CVC QUE TENEMOS POR CADA PSKEY ANTERIOR ESTA VACIA
                     'SI ESTA VACIA TENEMOS QUE HACER PSCLEAR
-                    TestEngine.psClear(TEHandler, &H293, 0)
+                    TestEngine.psClear(TEHandler, PSKEY_USR9, PS_STORES_DEFAULT)
 
                 Else
                     rellenar_DataCVC(cvc_xml_pskey9)                   'CONVERTIR CADENA CVC EN ARRAY USHORT
                     size_Array = Math.Ceiling(cvc_xml_pskey9.Length / 5) 'TAMAÑO DEL ARRAY DE DATOS QUE ME DEMANDA PSWRITEUSRVALUE
-                    TestEngine.psWriteUsrValue(TEHandler, 9, size_Array, DataCVC)
+                    TestEngine.psWriteUsrValue(TEHandler, PS_KEY_CVC_9, size_Array, DataCVC)
                 End If
 
 
                 If cvc_xml_pskey10 = "0" Then
                     'SI ESTA VACIA TENEMOS QUE HACER PSCLEAR
-                    TestEngine.psClear(TEHandler, &H294, 0)
+                    TestEngine.psClear(TEHandler, PSKEY_USR10, PS_STORES_DEFAULT)
 
                 Else
                     rellenar_DataCVC(cvc_xml_pskey10)                   'CONVERTIR CADENA CVC EN ARRAY USHORT
                     size_Array = Math.Ceiling(cvc_xml_pskey10.Length / 5) 'TAMAÑO DEL ARRAY DE DATOS QUE ME DEMANDA PSWRITEUSRVALUE
-                    TestEngine.psWriteUsrValue(TEHandler, 10, size_Array, DataCVC)
+                    TestEngine.psWriteUsrValue(TEHandler, PS_KEY_CVC_10, size_Array, DataCVC)
                 End If
 
 
                 If cvc_xml_pskey11 = "0" Then
                     'SI ESTA VACIA TENEMOS QUE HACER PSCLEAR
-                    TestEngine.psClear(TEHandler, &H295, 0)
+                    TestEngine.psClear(TEHandler, PSKEY_USR11, PS_STORES_DEFAULT)
 
                 Else
                     rellenar_DataCVC(cvc_xml_pskey11)                   'CONVERTIR CADENA CVC EN ARRAY USHORT
                     size_Array = Math.Ceiling(cvc_xml_pskey11.Length / 5) 'TAMAÑO DEL ARRAY DE DATOS QUE ME DEMANDA PSWRITEUSRVALUE
-                    TestEngine.psWriteUsrValue(TEHandler, 11, size_Array, DataCVC)
+                    TestEngine.psWriteUsrValue(TEHandler, PS_KEY_CVC_11, size_Array, DataCVC)
                 End If
             End If
 
@@ -250,34 +251,34 @@ Partial Public Class frmBNConfig
 
                 If cvc_xml_pskey9 = "0" Then         'COMPROBAR SI LA CADENA CVC QUE TENEMOS POR CADA PSKEY ANTERIOR ESTA VACIA
                     'SI ESTA VACIA TENEMOS QUE HACER PSCLEAR
-                    TestEngine.psClear(TEHandler, &H293, 0)
+                    TestEngine.psClear(TEHandler, PSKEY_USR9, PS_STORES_DEFAULT)
 
                 Else
                     rellenar_DataCVC(cvc_xml_pskey9)                   'CONVERTIR CADENA CVC EN ARRAY USHORT
                     size_Array = Math.Ceiling(cvc_xml_pskey9.Length / 5) 'TAMAÑO DEL ARRAY DE DATOS QUE ME DEMANDA PSWRITEUSRVALUE
-                    TestEngine.psWriteUsrValue(TEHandler, 9, size_Array, DataCVC)
+                    TestEngine.psWriteUsrValue(TEHandler, PS_KEY_CVC_9, size_Array, DataCVC)
                 End If
 
 
                 If cvc_xml_pskey10 = "0" Then
                     'SI ESTA VACIA TENEMOS QUE HACER PSCLEAR
-                    TestEngine.psClear(TEHandler, &H294, 0)
+                    TestEngine.psClear(TEHandler, PSKEY_USR10, PS_STORES_DEFAULT)
 
                 Else
                     rellenar_DataCVC(cvc_xml_pskey10)                   'CONVERTIR CADENA CVC EN ARRAY USHORT
                     size_Array = Math.Ceiling(cvc_xml_pskey10.Length / 5) 'TAMAÑO DEL ARRAY DE DATOS QUE ME DEMANDA PSWRITEUSRVALUE
-                    TestEngine.psWriteUsrValue(TEHandler, 10, size_Array, DataCVC)
+                    TestEngine.psWriteUsrValue(TEHandler, PS_KEY_CVC_10, size_Array, DataCVC)
                 End If
 
 
                 If cvc_xml_pskey11 = "0" Then
                     'SI ESTA VACIA TENEMOS QUE HACER PSCLEAR
-                    TestEngine.psClear(TEHandler, &H295, 0)
+                    TestEngine.psClear(TEHandler, PSKEY_USR11, PS_STORES_DEFAULT)
 
                 Else
                     rellenar_DataCVC(cvc_xml_pskey11)                   'CONVERTIR CADENA CVC EN ARRAY USHORT
                     size_Array = Math.Ceiling(cvc_xml_pskey11.Length / 5) 'TAMAÑO DEL ARRAY DE DATOS QUE ME DEMANDA PSWRITEUSRVALUE
-                    TestEngine.psWriteUsrValue(TEHandler, 11, size_Array, DataCVC)
+                    TestEngine.psWriteUsrValue(TEHandler, PS_KEY_CVC_11, size_Array, DataCVC)
                 End If
             End If
         End If
