@@ -306,8 +306,7 @@ Partial Public Class frmBNConfig
             ' The separator at offset i * 5 + 4 is never read, so any single character can serve
             ' as separator.
             ' Val reads four hex digits as a signed 16-bit value, so the mask gives back 8000..FFFF.
-            Dim temp As Integer = Val("&H" + cadena.Substring(i * 5, 4)) And &HFFFF 'CONVERTIMOS DE STRING A INTERGER 
-            DataCVC(i) = CType(temp, UShort)
+            DataCVC(i) = Val("&H" + cadena.Substring(i * 5, 4)) And &HFFFF 'CONVERTIMOS DE STRING A INTERGER 
         Next i
 
     End Sub
@@ -585,9 +584,9 @@ Partial Public Class frmBNConfig
             barMIC_GAIN.Enabled = True
             barTotal_gain.Enabled = True
             Val_Mic_Gain.BackColor = System.Drawing.Color.Transparent
-            Val_Mic_Gain.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+            Val_Mic_Gain.ForeColor = System.Drawing.Color.FromArgb(192, 255, 255)
             Val_Total_Gain.BackColor = System.Drawing.Color.Transparent
-            Val_Total_Gain.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+            Val_Total_Gain.ForeColor = System.Drawing.Color.FromArgb(192, 255, 255)
             pic_unlock.Visible = True
             pic_lock.Visible = False
         End If
@@ -614,7 +613,6 @@ Partial Public Class frmBNConfig
     Private Sub compararPresetPC()
 
         Dim ruta_preset As String
-        Dim exit_ciclo As Boolean = False
 
         '-----PILOTO
 
@@ -627,7 +625,6 @@ Partial Public Class frmBNConfig
             btnPredeterminar3.BackColor = System.Drawing.Color.DarkGray
         End If
 
-        exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset1.xml"
         If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar1.BackColor = System.Drawing.Color.Gold
@@ -636,7 +633,6 @@ Partial Public Class frmBNConfig
             btnPredeterminar3.BackColor = System.Drawing.Color.DarkGray
         End If
 
-        exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset2.xml"
         If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar2.BackColor = System.Drawing.Color.Gold
@@ -645,7 +641,6 @@ Partial Public Class frmBNConfig
             btnPredeterminar3.BackColor = System.Drawing.Color.DarkGray
         End If
 
-        exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset3.xml"
         If (Dir(ruta_preset) <> "" AndAlso (leerPresetPC(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar3.BackColor = System.Drawing.Color.Gold
@@ -663,7 +658,6 @@ Partial Public Class frmBNConfig
     Private Sub compararPresetRL()
 
         Dim ruta_preset As String
-        Dim exit_ciclo As Boolean = False
 
         '-----PILOTO
 
@@ -676,7 +670,6 @@ Partial Public Class frmBNConfig
             btnPredeterminar3.BackColor = System.Drawing.Color.DarkGray
         End If
 
-        exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset1.xml"
         If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar1.BackColor = System.Drawing.Color.Gold
@@ -685,7 +678,6 @@ Partial Public Class frmBNConfig
             btnPredeterminar3.BackColor = System.Drawing.Color.DarkGray
         End If
 
-        exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset2.xml"
         If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar2.BackColor = System.Drawing.Color.Gold
@@ -694,7 +686,6 @@ Partial Public Class frmBNConfig
             btnPredeterminar3.BackColor = System.Drawing.Color.DarkGray
         End If
 
-        exit_ciclo = False
         ruta_preset = System.Environment.CurrentDirectory + "\BN3000_preset3.xml"
         If (Dir(ruta_preset) <> "" AndAlso (leerPresetRL(XmlReader.Create(ruta_preset)))) Then
             btnPredeterminar3.BackColor = System.Drawing.Color.Gold
