@@ -445,13 +445,13 @@ Partial Public Class frmBNConfig
     Private Function Control_Teclas(ByVal Tipo As TipoTexto, ByVal Tecla As Char) As Boolean
 
         ' Backspace and "." are accepted in every mode, including the hex and numeric ones.
-        If Tecla = ChrW(8) Or Tecla = "." Then ' Permitir borrar
+        If Tecla = ControlChars.Back Or Tecla = "." Then ' Permitir borrar
             Return False
         End If
 
         ' Enter moves focus as Tab does and is swallowed. When a button is active, Enter is passed
         ' through so the button still clicks.
-        If Tecla = ChrW(13) Then  ' Simula cambiar de pestaña 
+        If Tecla = ControlChars.Cr Then  ' Simula cambiar de pestaña 
             If TypeOf Me.ActiveControl Is Button Then
                 Return False
             Else

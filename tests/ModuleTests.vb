@@ -97,7 +97,7 @@ Public Class ModuleTests
             Assert.AreEqual({c.Item2, c.Item3}, {form.LblBatt.Text, form.BatLevel.Value}, c.Item1(0))
             Answer(Sub() form.btnExit.PerformClick())
         Next
-        Assert.AreEqual(form.msgReadFail & "BATTERY STATE", Messages.Single())
+        Assert.AreEqual(frmBNConfig.msgReadFail & "BATTERY STATE", Messages.Single())
     End Sub
 
     <Test> Public Sub LevelOutOfRangeOrUnreadableIsReported()

@@ -1,6 +1,6 @@
 Imports Res = BluePelvevo3000.My.Resources.Resource
 
-''' <summary>The screen's own jobs, on a connected module.</summary>
+''' <summary>The screen's own controls, on a connected module.</summary>
 Public Class ScreenTests
     Inherits Harness
 
